@@ -40,7 +40,7 @@ Public Class frmConverter
         moltiplicatori(1, 5) = "biliardi"
 
         ' Verifica se il numero da convertire rientri tra quelli trattati dal programma
-        Dim valore_massimo_applicabile As Long = 1000000000000000000
+        Dim valore_massimo_applicabile As Long = 999999999999999999
 
         ' Every early return resets the cursor that was set at the start.
         If num < 0 Then
