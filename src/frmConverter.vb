@@ -145,7 +145,12 @@ Public Class frmConverter
 
     Private Sub btnConverti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConverti.Click
         If IsNumeric(txtConvertire.Text) = True Then
-            lblConvertito.Text = int_to_string(txtConvertire.Text)
+            Try
+                lblConvertito.Text = int_to_string(txtConvertire.Text)
+            Catch ex As OverflowException
+                ' A number beyond a Long gets the answer of the Long at the same end.
+                lblConvertito.Text = int_to_string(Math.Sign(CDbl(txtConvertire.Text)) * Long.MaxValue)
+            End Try
         Else
             lblConvertito.Text = "Non lasciare vuoto e non inserire lettere!"
             Console.Beep(2000, 100)

@@ -33,6 +33,8 @@ Public Class ConversioneTest
     <InlineData("abc", "Non lasciare vuoto e non inserire lettere!")>
     <InlineData("-1", "Minimo 0!")>
     <InlineData("1e18", "Massimo 999999999999999999!")>
+    <InlineData("1e19", "Massimo 999999999999999999!")>
+    <InlineData("-1e19", "Minimo 0!")>
     Public Sub RisposteDiErrore(ByVal testo As String, ByVal risposta As String)
         Assert.Equal(risposta, Converti(testo))
     End Sub
