@@ -1,9 +1,9 @@
 Public Class frmConverter
 
     Private Shared Function IsNumeric(ByVal Expression As Object) As Boolean
-        Dim numtype As [Double]
-        Return [Double].TryParse(Convert.ToString(Expression), System.Globalization.NumberStyles.Any, _
-                                 System.Globalization.NumberFormatInfo.InvariantInfo, numtype)
+        Dim numero As Double
+        Return Double.TryParse(Convert.ToString(Expression), System.Globalization.NumberStyles.Any, _
+                               System.Globalization.NumberFormatInfo.InvariantInfo, numero)
     End Function
 
     Private Function int_to_string(ByVal num As Long, Optional ByVal centOOttanta As Boolean = False) As String
