@@ -12,7 +12,7 @@ Public Class frmConverter
         Dim tre_cifre(2), primo As String
         Dim i, gruppo, due_cifre As Integer
         Dim prefisso(2) As String
-        Dim unita(), decine_da10a19(), decine_10a90(), centinaia_0a999() As String
+        Dim unita(), decine_da10a19(), decine_10a90(), centinaia() As String
         ' Row 0 holds the singular words and row 1 the plural, indexed by group.
         Dim moltiplicatori(1, 5) As String
 
@@ -25,7 +25,7 @@ Public Class frmConverter
                                               "quindici", "sedici", "dicias" + unita(7), "dici" + unita(8), "dician" + unita(9)}
         decine_10a90 = New String() {"", decine_da10a19(0), "venti", unita(3) + "nta", "quaranta", _
                                        "cinquanta", "sessanta", "settanta", "ottanta", "novanta"}
-        centinaia_0a999 = New String() {"cent", "cento"}
+        centinaia = New String() {"cent", "cento"}
         moltiplicatori(0, 0) = ""                       'cento
         moltiplicatori(0, 1) = "mille"                 '100 +1 zero = mille
         moltiplicatori(0, 2) = "milione"               '1000.000 +6 zeri = milione
@@ -116,9 +116,9 @@ Public Class frmConverter
                         c = 1
                     End If
                     If Not tre_cifre(0) = 1 Then
-                        prefisso(0) = unita(tre_cifre(0)) & centinaia_0a999(c)
+                        prefisso(0) = unita(tre_cifre(0)) & centinaia(c)
                     Else
-                        prefisso(0) = centinaia_0a999(c)
+                        prefisso(0) = centinaia(c)
                     End If
                 End If
                 ' Unione delle parti tradotte in lettere
