@@ -9,14 +9,14 @@ Public Class frmConverter
     Private Function int_to_string(ByVal num As Long, Optional ByVal centOOttanta As Boolean = False) As String
         Me.Cursor = Cursors.WaitCursor
         Dim cifre As String = num.ToString
-        Dim tre_cifre(2), primo As String
+        Dim tre_cifre(2), risultato As String
         Dim i, gruppo, due_cifre As Integer
         Dim prefisso(2) As String
         Dim unita(), decine_da10a19(), decine_10a90(), centinaia() As String
         ' Row 0 holds the singular words and row 1 the plural, indexed by group.
         Dim moltiplicatori(1, 5) As String
 
-        primo = ""
+        risultato = ""
         gruppo = 0
         ' Definizione delle variabili poste sotto forma di array
         unita = New String() {"", "uno", "due", "tre", "quattro", _
@@ -124,14 +124,14 @@ Public Class frmConverter
                 ' Unione delle parti tradotte in lettere
                 If n = 1 And (Not gruppo = 0) Then
                     If gruppo >= 2 Then
-                        primo = "un" & moltiplicatori(0, gruppo) & primo
+                        risultato = "un" & moltiplicatori(0, gruppo) & risultato
                     Else
-                        primo = moltiplicatori(0, gruppo) & primo
+                        risultato = moltiplicatori(0, gruppo) & risultato
                     End If
                 Else
                     ' Each group's words go in front of the text built so far, because groups are
                     ' handled from the lowest up.
-                    primo = prefisso(0) & prefisso(1) & prefisso(2) & moltiplicatori(1, gruppo) & primo
+                    risultato = prefisso(0) & prefisso(1) & prefisso(2) & moltiplicatori(1, gruppo) & risultato
                 End If
             End If
             gruppo += 1
@@ -140,7 +140,7 @@ Public Class frmConverter
         Console.Beep(1000, 100)
         Console.Beep(2000, 100)
         Me.Cursor = Cursors.Default
-        Return primo
+        Return risultato
     End Function
 
     Private Sub btnConverti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConverti.Click
